@@ -1,0 +1,129 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmCanvassReportByScheme
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCanvassReportByScheme))
+        Me.dateEndDate = New System.Windows.Forms.DateTimePicker
+        Me.lbEndDate = New System.Windows.Forms.Label
+        Me.dateStartDate = New System.Windows.Forms.DateTimePicker
+        Me.lblStartDate = New System.Windows.Forms.Label
+        Me.lstScheme = New System.Windows.Forms.ComboBox
+        Me.labScheme = New System.Windows.Forms.Label
+        Me.ButCancel = New System.Windows.Forms.Button
+        Me.ButOK = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'dateEndDate
+        '
+        Me.dateEndDate.Location = New System.Drawing.Point(105, 77)
+        Me.dateEndDate.Name = "dateEndDate"
+        Me.dateEndDate.Size = New System.Drawing.Size(270, 20)
+        Me.dateEndDate.TabIndex = 31
+        '
+        'lbEndDate
+        '
+        Me.lbEndDate.Location = New System.Drawing.Point(18, 79)
+        Me.lbEndDate.Name = "lbEndDate"
+        Me.lbEndDate.Size = New System.Drawing.Size(75, 15)
+        Me.lbEndDate.TabIndex = 30
+        Me.lbEndDate.Text = "End Date"
+        '
+        'dateStartDate
+        '
+        Me.dateStartDate.Location = New System.Drawing.Point(105, 51)
+        Me.dateStartDate.Name = "dateStartDate"
+        Me.dateStartDate.Size = New System.Drawing.Size(270, 20)
+        Me.dateStartDate.TabIndex = 29
+        '
+        'lblStartDate
+        '
+        Me.lblStartDate.Location = New System.Drawing.Point(18, 53)
+        Me.lblStartDate.Name = "lblStartDate"
+        Me.lblStartDate.Size = New System.Drawing.Size(75, 15)
+        Me.lblStartDate.TabIndex = 27
+        Me.lblStartDate.Text = "Start Date"
+        '
+        'lstScheme
+        '
+        Me.lstScheme.DisplayMember = "Name"
+        Me.lstScheme.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.lstScheme.Location = New System.Drawing.Point(105, 18)
+        Me.lstScheme.Name = "lstScheme"
+        Me.lstScheme.Size = New System.Drawing.Size(270, 21)
+        Me.lstScheme.TabIndex = 24
+        Me.lstScheme.ValueMember = "ID"
+        '
+        'labScheme
+        '
+        Me.labScheme.Location = New System.Drawing.Point(18, 21)
+        Me.labScheme.Name = "labScheme"
+        Me.labScheme.Size = New System.Drawing.Size(75, 15)
+        Me.labScheme.TabIndex = 25
+        Me.labScheme.Text = "Scheme"
+        '
+        'ButCancel
+        '
+        Me.ButCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.ButCancel.Location = New System.Drawing.Point(399, 48)
+        Me.ButCancel.Name = "ButCancel"
+        Me.ButCancel.Size = New System.Drawing.Size(75, 23)
+        Me.ButCancel.TabIndex = 28
+        Me.ButCancel.Text = "Cancel"
+        '
+        'ButOK
+        '
+        Me.ButOK.Enabled = False
+        Me.ButOK.Location = New System.Drawing.Point(399, 15)
+        Me.ButOK.Name = "ButOK"
+        Me.ButOK.Size = New System.Drawing.Size(75, 23)
+        Me.ButOK.TabIndex = 26
+        Me.ButOK.Text = "OK"
+        '
+        'frmCanvassReportByScheme
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(493, 112)
+        Me.Controls.Add(Me.dateEndDate)
+        Me.Controls.Add(Me.lbEndDate)
+        Me.Controls.Add(Me.dateStartDate)
+        Me.Controls.Add(Me.lblStartDate)
+        Me.Controls.Add(Me.lstScheme)
+        Me.Controls.Add(Me.labScheme)
+        Me.Controls.Add(Me.ButCancel)
+        Me.Controls.Add(Me.ButOK)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "frmCanvassReportByScheme"
+        Me.Text = "Calranor - Select Scheme & Date"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents dateEndDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lbEndDate As System.Windows.Forms.Label
+    Friend WithEvents dateStartDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblStartDate As System.Windows.Forms.Label
+    Friend WithEvents lstScheme As System.Windows.Forms.ComboBox
+    Friend WithEvents labScheme As System.Windows.Forms.Label
+    Friend WithEvents ButCancel As System.Windows.Forms.Button
+    Friend WithEvents ButOK As System.Windows.Forms.Button
+End Class
