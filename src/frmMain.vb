@@ -393,7 +393,7 @@ Public Class frmMain
 
     Private Sub mnuCanvassByCanvasser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCanvassByCanvasser.Click
 
-        Dim objfrmCRBC As New frmCanvasReport
+        Dim objfrmCRBC As New frmCanvassReportByDate
         Dim SQLDataSet As New DataSet
 
         'Show Canvass Form
