@@ -1,9 +1,12 @@
 #!/usr/bin/env bash
-# Builds the program, its stand-ins and its tests, then runs the tests under Mono.
+# Builds the program, its stand-ins and its tests, starts the web service stand-in, then runs
+# the tests under Mono.
 # Run it under an X display: xvfb-run -a bash test.sh
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build tests/Reports.Tests/Reports.Tests.vbproj -nologo -v q
+dotnet build stubs/ReportsService/ReportsService.vbproj -nologo -v q
+source stubs/ReportsService/service.sh
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 home=$(mktemp -d)
 # The program keeps its data folder under My Documents, which Mono takes from HOME.

@@ -13,7 +13,7 @@ Public Class frmCanvassReportByDate
     End Sub
 
     Private Sub frmCanvasReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim oDB As New Database.Database
+        Dim oDB As New Local.Database
         Dim ds As DataSet = oDB.Get_Canvassers
 
         If ds.Tables.Count > 0 Then

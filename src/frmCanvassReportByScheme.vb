@@ -20,7 +20,7 @@ Public Class frmCanvassReportByScheme
 
     Private Sub frmCanvasReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim db As New Database.Database
+        Dim db As New Local.Database
         Dim dsSchemes As DataSet
         dsSchemes = db.Get_UserSchemes_All(CurrentUserID)
 

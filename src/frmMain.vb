@@ -12,7 +12,7 @@ Public Class frmMain
     ''' <summary>
     ''' One service proxy is created with the form and reused for every call.
     ''' </summary>
-    Private WebService As New Reports.Database.Database
+    Private WebService As New Reports.Local.Database
 
     Private CurrentUserID As Long
 

@@ -21,7 +21,7 @@ Public Class frmMonthlyProgressReport
     End Sub
 
     Private Sub frmMonthlyProgressReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim DB As New Database.Database
+        Dim DB As New Local.Database
         Dim Data As DataSet
 
         ' Selects by item text, so MonthName must return exactly one of the twelve designer

@@ -23,7 +23,7 @@ Public Class frmMonthlyProgressReportStartYear
     End Sub
 
     Private Sub frmMonthlyProgressReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim DB As New Database.Database
+        Dim DB As New Local.Database
         Dim Data As DataSet
 
         'populate schemes

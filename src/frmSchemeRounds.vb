@@ -29,7 +29,7 @@ Public Class frmSchemeRounds
     End Sub
 
     Private Sub frmAgents_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim db As New Database.Database
+        Dim db As New Local.Database
         Dim schemes As DataSet
 
         schemes = db.Get_UserSchemes(CurrentUserID)
@@ -50,7 +50,7 @@ Public Class frmSchemeRounds
     End Sub
 
     Private Sub lstSchemes_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstSchemes.SelectedIndexChanged
-        Dim db As New Database.Database
+        Dim db As New Local.Database
         Dim rounds As DataSet
 
         rounds = db.Get_Rounds(lstSchemes.SelectedValue)

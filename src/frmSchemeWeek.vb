@@ -15,7 +15,7 @@ Public Class frmSchemeWeek
         Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub frmScheme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim db As New Reports.Database.Database
+        Dim db As New Reports.Local.Database
         Dim ds As DataSet = db.Get_UserSchemes(Me.CurrentUserID)
 
         If ds.Tables.Count > 0 Then
@@ -63,7 +63,7 @@ Public Class frmSchemeWeek
     End Sub
 
     Private Sub lstSchemes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSchemes.SelectedIndexChanged
-        Dim db As New Reports.Database.Database
+        Dim db As New Reports.Local.Database
         Dim lstDrawsRowView As DataRowView
         Dim ds As New DataSet
 

@@ -11,7 +11,7 @@ Public Class frmSchemes
         Me.DialogResult = DialogResult.OK
     End Sub
     Private Sub frmAgents_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim db As New Reports.Database.Database
+        Dim db As New Reports.Local.Database
         Dim ds As DataSet = db.Get_UserSchemes(Me.CurrentUserID)
 
         ' With no table returned, the list stays empty and only Cancel closes the dialog.

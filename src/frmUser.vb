@@ -25,7 +25,7 @@ Public Class frmUser
         labStatus.Text = "Please Wait: Checking Login Information"
 
         'Check Login Details
-        Dim obj_db As New Database.Database
+        Dim obj_db As New Local.Database
         ' Both fields are trimmed before the check. An ID of zero or less means the login was
         ' rejected.
         Dim CurrentUserID As Long = obj_db.Check_Login_Details(txtUsername.Text.Trim, txtPassword.Text.Trim)

@@ -20,7 +20,7 @@ Public Class frmWeeklySummaryAgents
     Private Sub frmWeeklySummaryAgents_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Get Details
-        Dim objDB As New Database.Database
+        Dim objDB As New Local.Database
 
         'Get Agent Data
         Dim ds_Agents As DataSet = objDB.Get_Agents(CurrentUserID)

@@ -27,7 +27,7 @@ Public Class frmWeeklySummarySO
     End Sub
 
     Private Sub frmWeeklySummarySchemes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim oSort As Database.Database = New Database.Database
+        Dim oSort As Local.Database = New Local.Database
 
         Dim dsSchemes As DataSet = oSort.Get_UserSchemes_All(CurrentUserID)
 

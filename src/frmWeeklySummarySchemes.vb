@@ -14,7 +14,7 @@ Public Class frmWeeklySummarySchemes
     End Sub
 
     Private Sub frmWeeklySummarySchemes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Database As New Global.Reports.Database.Database
+        Dim Database As New Global.Reports.Local.Database
         Dim data As DataSet
 
         data = Database.Get_UserSchemes_All(CurrentUserID)

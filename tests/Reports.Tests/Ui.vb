@@ -1,12 +1,15 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Answers the program's modal windows: a handler waits on Application.Idle, inside the window's
-''' own message loop, until a visible form of the type asked for is open, then acts on it once.
+''' Drives the program as a user would. Modal windows are answered from Application.Idle, inside
+''' the window's own message loop, once a visible form of the type asked for is open.
 ''' </summary>
 Friend Module Ui
 
-    Public Sub Answer(Of T As Form)(ByVal action As Action(Of T))
+    Public Const User As String = "ANNE"
+    Public Const Password As String = "Secret1"
+
+    Public Function Answer(Of T As Form)(ByVal action As Action(Of T)) As EventHandler
         Dim handler As EventHandler = Nothing
         handler = Sub(sender, e)
                       Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
@@ -16,6 +19,58 @@ Friend Module Ui
                       End If
                   End Sub
         AddHandler Application.Idle, handler
+        Return handler
+    End Function
+
+    ''' <summary>
+    ''' Logs in through frmUser and runs the steps in the main window that the login opens.
+    ''' </summary>
+    Public Sub InMainWindow(ByVal steps As Action(Of frmMain))
+        Dim failure As Exception = Nothing
+        Dim opened As Boolean = False
+        Using login As New frmUser
+            login.Show()
+            login.txtUsername.Text = User
+            login.txtPassword.Text = Password
+            Dim handler As EventHandler = Answer(Of frmMain)(Sub(main)
+                                                                 opened = True
+                                                                 Try
+                                                                     steps(main)
+                                                                 Catch ex As Exception
+                                                                     failure = ex
+                                                                 Finally
+                                                                     main.Close()
+                                                                 End Try
+                                                             End Sub)
+            login.ButOK.PerformClick()
+            RemoveHandler Application.Idle, handler
+        End Using
+        Assert.True(opened, "the main window did not open")
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
+
+    ''' <summary>
+    ''' Clicks a menu item and answers the dialog it shows by choosing and pressing OK.
+    ''' </summary>
+    Public Sub Choose(Of T As Form)(ByVal item As MenuItem, ByVal choices As Action(Of T))
+        Answer(Of T)(Sub(dialog)
+                         choices(dialog)
+                         CType(dialog.Controls.Find("ButOK", True).Single(), Button).PerformClick()
+                         ' A choice that leaves OK disabled must not hang the test: the dialog closes as cancelled.
+                         If dialog.Visible Then dialog.Close()
+                     End Sub)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The rows that the report in the viewer received, as the viewer's grid shows them.
+    ''' </summary>
+    Public Function Shown(ByVal main As frmMain) As DataTable
+        Return CType(main.CrystalReportViewer.Controls.OfType(Of DataGridView)().Single().DataSource, DataTable)
+    End Function
+
+    Public Function Column(ByVal table As DataTable, ByVal name As String) As String()
+        Return table.Rows.Cast(Of DataRow)().Select(Function(r) Convert.ToString(r(name), Globalization.CultureInfo.InvariantCulture)).ToArray()
+    End Function
 
 End Module
