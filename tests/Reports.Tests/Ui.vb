@@ -63,6 +63,26 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
+    ''' Runs the steps, answering each message box that they show; returns the messages' texts.
+    ''' </summary>
+    Public Function Messages(ByVal steps As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim handler As EventHandler = Sub(sender, e)
+                                          For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm").ToList()
+                                              texts.Add(CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box)))
+                                              box.Close()
+                                          Next
+                                      End Sub
+        AddHandler Application.Idle, handler
+        Try
+            steps()
+        Finally
+            RemoveHandler Application.Idle, handler
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>
     ''' The rows that the report in the viewer received, as the viewer's grid shows them.
     ''' </summary>
     Public Function Shown(ByVal main As frmMain) As DataTable
