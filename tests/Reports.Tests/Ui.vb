@@ -10,9 +10,13 @@ Friend Module Ui
     Public Const Password As String = "Secret1"
 
     Public Function Answer(Of T As Form)(ByVal action As Action(Of T)) As EventHandler
+        Return AnswerForm(Function(f) TypeOf f Is T, Sub(f) action(CType(f, T)))
+    End Function
+
+    Public Function AnswerForm(ByVal wanted As Func(Of Form, Boolean), ByVal action As Action(Of Form)) As EventHandler
         Dim handler As EventHandler = Nothing
         handler = Sub(sender, e)
-                      Dim form As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                      Dim form As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible AndAlso wanted(f))
                       If form IsNot Nothing Then
                           RemoveHandler Application.Idle, handler
                           action(form)
