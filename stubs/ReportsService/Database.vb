@@ -50,6 +50,10 @@ Public Class Database
         Return New Date(CInt(parts(0)), CInt(parts(2)), CInt(parts(1)))
     End Function
 
+    Private Shared Function Between(ByVal value As Object, ByVal first As Date, ByVal last As Date) As Boolean
+        Return CDate(value) >= first AndAlso CDate(value) <= last
+    End Function
+
     Private Shared Function UserSchemeIDs(ByVal UserID As Long) As List(Of Long)
         Return Rows("UserSchemes").Where(Function(r) CLng(r("UserID")) = UserID).Select(Function(r) CLng(r("SchemeID"))).ToList()
     End Function
@@ -62,6 +66,13 @@ Public Class Database
         If UserID = -1 Then Return Function(id) True
         Dim ids As List(Of Long) = UserSchemeIDs(UserID)
         Return Function(id) ids.Contains(id)
+    End Function
+
+    Private Const SchemeColumns As String = "ID:Int64,Name,ParentID:Int64"
+
+    Private Shared Function UserSchemes(ByVal UserID As Long) As IEnumerable(Of Object())
+        Dim ids As List(Of Long) = UserSchemeIDs(UserID)
+        Return Rows("Schemes").Where(Function(s) ids.Contains(CLng(s("ID")))).Select(Function(s) New Object() {s("ID"), s("Name"), s("ParentID")})
     End Function
 
     Private Shared Function SchemeName(ByVal SchemeID As Long) As String
@@ -119,7 +130,7 @@ Public Class Database
     Private Shared Function SignUps(ByVal canvasser As Long, ByVal dateStartDate As String, ByVal dateEndDate As String) As IEnumerable(Of DataRow)
         Dim first As Date = ParseDate(dateStartDate)
         Dim last As Date = ParseDate(dateEndDate)
-        Return Rows("Customers").Where(Function(c) (canvasser = -1 OrElse CLng(c("CanvasserID")) = canvasser) AndAlso CDate(c("SignUpDate")) >= first AndAlso CDate(c("SignUpDate")) <= last)
+        Return Rows("Customers").Where(Function(c) (canvasser = -1 OrElse CLng(c("CanvasserID")) = canvasser) AndAlso Between(c("SignUpDate"), first, last))
     End Function
 
     Private Shared Function CanvasserName(ByVal id As Long) As String
@@ -152,10 +163,10 @@ Public Class Database
         Dim customers As List(Of DataRow) = Rows("Customers").Where(Function(c) scope(CLng(c("SchemeID"))) AndAlso PickupWanted(c, Pickup)).ToList()
         Dim numbers As List(Of Long) = customers.Select(Function(c) CLng(c("CustomerNumber"))).ToList()
         Return New Object() {
-            customers.Where(Function(c) CDate(c("SignUpDate")) >= first AndAlso CDate(c("SignUpDate")) <= last).Count(),
-            customers.Where(Function(c) IsCancelled(c) AndAlso CDate(c("CancelDate")) >= first AndAlso CDate(c("CancelDate")) <= last).Count(),
+            customers.Where(Function(c) Between(c("SignUpDate"), first, last)).Count(),
+            customers.Where(Function(c) IsCancelled(c) AndAlso Between(c("CancelDate"), first, last)).Count(),
             customers.Where(Function(c) CDate(c("SignUpDate")) <= last AndAlso (Not IsCancelled(c) OrElse CDate(c("CancelDate")) > last)).Count(),
-            Rows("Payments").Where(Function(p) numbers.Contains(CLng(p("CustomerNumber"))) AndAlso CDate(p("PaymentDate")) >= first AndAlso CDate(p("PaymentDate")) <= last).Sum(Function(p) CDec(p("Amount")))}
+            Rows("Payments").Where(Function(p) numbers.Contains(CLng(p("CustomerNumber"))) AndAlso Between(p("PaymentDate"), first, last)).Sum(Function(p) CDec(p("Amount")))}
     End Function
 
     Private Const ProgressColumns As String = "NewCustomers:Int32,CancelledCustomers:Int32,ActiveCustomers:Int32,Amount:Decimal"
@@ -172,15 +183,13 @@ Public Class Database
     <WebMethod()>
     Public Function Get_UserSchemes(ByVal UserID As Long) As DataSet
         Log("Get_UserSchemes", UserID)
-        Dim ids As List(Of Long) = UserSchemeIDs(UserID)
-        Return Answer("Schemes", "ID:Int64,Name,ParentID:Int64", Rows("Schemes").Where(Function(s) ids.Contains(CLng(s("ID")))).Select(Function(s) New Object() {s("ID"), s("Name"), s("ParentID")}))
+        Return Answer("Schemes", SchemeColumns, UserSchemes(UserID))
     End Function
 
     <WebMethod()>
     Public Function Get_UserSchemes_All(ByVal UserID As Long) As DataSet
         Log("Get_UserSchemes_All", UserID)
-        Dim ids As List(Of Long) = UserSchemeIDs(UserID)
-        Return Answer("Schemes", "ID:Int64,Name,ParentID:Int64", {New Object() {-1L, "All Schemes", -1L}}.Concat(Rows("Schemes").Where(Function(s) ids.Contains(CLng(s("ID")))).Select(Function(s) New Object() {s("ID"), s("Name"), s("ParentID")})))
+        Return Answer("Schemes", SchemeColumns, {New Object() {-1L, "All Schemes", -1L}}.Concat(UserSchemes(UserID)))
     End Function
 
     <WebMethod()>
@@ -289,25 +298,39 @@ Public Class Database
     <WebMethod()>
     Public Function Get_IMail_Data(ByVal SchemeID As Long, ByVal RoundID As Long, ByVal Active As Boolean, ByVal Cancelled As Boolean, ByVal Pickup As Long) As DataSet
         Log("Get_IMail_Data", SchemeID, RoundID, Active, Cancelled, Pickup)
-        Return Answer("IMail", AddressColumns, CustomersOf(SchemeID, RoundID, Active, Cancelled).Where(Function(c) Pickup = 0 OrElse PickupWanted(c, Pickup)).Select(AddressOf Address))
+        Return IMail(CustomersOf(SchemeID, RoundID, Active, Cancelled), Pickup)
     End Function
 
     <WebMethod()>
     Public Function Get_IMail_Postal_Data(ByVal SchemeID As Long, ByVal Active As Boolean, ByVal Cancelled As Boolean, ByVal Pickup As Long) As DataSet
         Log("Get_IMail_Postal_Data", SchemeID, Active, Cancelled, Pickup)
-        Return Answer("IMail", AddressColumns, Rows("Customers").Where(Function(c) CLng(c("SchemeID")) = SchemeID AndAlso StatusWanted(c, Active, Cancelled) AndAlso (Pickup = 0 OrElse PickupWanted(c, Pickup))).Select(AddressOf Address))
+        Return IMail(Rows("Customers").Where(Function(c) CLng(c("SchemeID")) = SchemeID AndAlso StatusWanted(c, Active, Cancelled)), Pickup)
+    End Function
+
+    ''' <summary>
+    ''' Address rows; Pickup 1 or 2 keeps only that pickup code, 0 keeps every customer.
+    ''' </summary>
+    Private Shared Function IMail(ByVal customers As IEnumerable(Of DataRow), ByVal Pickup As Long) As DataSet
+        Return Answer("IMail", AddressColumns, customers.Where(Function(c) Pickup = 0 OrElse PickupWanted(c, Pickup)).Select(AddressOf Address))
     End Function
 
     <WebMethod()>
     Public Function Get_Adverts_Data(ByVal SchemeID As Long) As DataSet
         Log("Get_Adverts_Data", SchemeID)
-        Return Answer("Adverts", "CustomerName,EmailAddress", Rows("Customers").Where(Function(c) CLng(c("SchemeID")) = SchemeID AndAlso CBool(c("Adverts"))).Select(Function(c) New Object() {c("CustomerName"), c("EmailAddress")}))
+        Return OptedIn("Adverts", SchemeID)
     End Function
 
     <WebMethod()>
     Public Function Get_News_Data(ByVal SchemeID As Long) As DataSet
         Log("Get_News_Data", SchemeID)
-        Return Answer("News", "CustomerName,EmailAddress", Rows("Customers").Where(Function(c) CLng(c("SchemeID")) = SchemeID AndAlso CBool(c("News"))).Select(Function(c) New Object() {c("CustomerName"), c("EmailAddress")}))
+        Return OptedIn("News", SchemeID)
+    End Function
+
+    ''' <summary>
+    ''' Name and e-mail of the scheme's customers whose opt-in column (Adverts or News) is set.
+    ''' </summary>
+    Private Shared Function OptedIn(ByVal optIn As String, ByVal SchemeID As Long) As DataSet
+        Return Answer(optIn, "CustomerName,EmailAddress", Rows("Customers").Where(Function(c) CLng(c("SchemeID")) = SchemeID AndAlso CBool(c(optIn))).Select(Function(c) New Object() {c("CustomerName"), c("EmailAddress")}))
     End Function
 
     <WebMethod()>
@@ -358,7 +381,7 @@ Public Class Database
         If WelcomeLetter Then
             Dim first As Date = ParseDate(dateStartDate)
             Dim last As Date = ParseDate(dateEndDate)
-            waiting = waiting.Where(Function(c) CDate(c("SignUpDate")) >= first AndAlso CDate(c("SignUpDate")) <= last)
+            waiting = waiting.Where(Function(c) Between(c("SignUpDate"), first, last))
         End If
         Return Answer("WelcomeLetter", AddressColumns, waiting.Select(AddressOf Address))
     End Function
