@@ -49,7 +49,7 @@ Public Class frmMain
     ''' </summary>
     Private Function CreateAdvertsDataSource(ByRef SQLDataSet As DataSet) As Boolean
 
-        Dim objWord As New Object
+        Dim objWord As Object = Nothing
         Dim objDocument As Object
         Dim objMailMerge As Object
         Dim intDataRow As Integer = 1
@@ -122,7 +122,7 @@ Public Class frmMain
     ''' </summary>
     Private Function CreateLabelsDataSource(ByRef SQLDataSet As DataSet) As Boolean
 
-        Dim objWord As New Object
+        Dim objWord As Object = Nothing
         Dim objDocument As Object
         Dim objMailMerge As Object
         Dim intDataRow As Integer = 1
@@ -194,7 +194,7 @@ Public Class frmMain
     ''' </summary>
     Private Function CreateNewsDataSource(ByRef SQLDataSet As DataSet) As Boolean
 
-        Dim objWord As New Object
+        Dim objWord As Object = Nothing
         Dim objDocument As Object
         Dim objMailMerge As Object
         Dim intDataRow As Integer = 1

@@ -44,4 +44,17 @@ Public Class DataSourceJobTests
         Assert.Equal({"NAME" & vbTab & "EMAIL_ADDRESS", vbTab}, lines)
     End Sub
 
+    <Fact>
+    Public Sub WithoutWordTheFailureIsShownAndNothingIsExported()
+        Dim word As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Word.dll")
+        Dim shown As List(Of String) = Nothing
+        IO.File.Move(word, word & ".absent")
+        Try
+            InMainWindow(Sub(main) shown = Messages(Sub() Choose(Of frmSchemes)(main.mnuDSAdverts, Sub(d) d.lstSchemes.SelectedIndex = 2)))
+        Finally
+            IO.File.Move(word & ".absent", word)
+        End Try
+        Assert.Equal({"Cannot create ActiveX component."}, shown)
+    End Sub
+
 End Class
