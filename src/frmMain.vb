@@ -425,8 +425,8 @@ Public Class frmMain
 
             Dim CR As New Canvass_Report_Pickup
             Dim temp As Date = objfrmCRBY.dateEndDate.Value.Date
-            temp.AddDays(1)
-            SQLDataSet = WebService.Get_CanvassReportByDate(objfrmCRBY.lstCanvasser.SelectedValue, objfrmCRBY.dateStartDate.Value.Date.Year.ToString & "-" & objfrmCRBY.dateStartDate.Value.Date.Day.ToString & "-" & objfrmCRBY.dateStartDate.Value.Date.Month.ToString, objfrmCRBY.dateEndDate.Value.Date.Year.ToString & "-" & temp.Day.ToString & "-" & objfrmCRBY.dateEndDate.Value.Date.Month.ToString)
+            temp = temp.AddDays(1)
+            SQLDataSet = WebService.Get_CanvassReportByDate(objfrmCRBY.lstCanvasser.SelectedValue, objfrmCRBY.dateStartDate.Value.Date.Year.ToString & "-" & objfrmCRBY.dateStartDate.Value.Date.Day.ToString & "-" & objfrmCRBY.dateStartDate.Value.Date.Month.ToString, temp.Year.ToString & "-" & temp.Day.ToString & "-" & temp.Month.ToString)
 
             'Set Data Source
             CR.SetDataSource(SQLDataSet.Tables(0))

@@ -79,6 +79,13 @@ Public Class ReportJobTests
                          Assert.IsType(Of Canvass_Report_Pickup)(main.CrystalReportViewer.ReportSource)
                          Assert.Equal({"1002", "1008"}, Column(Shown(main), "CustomerNumber"))
                          Assert.Equal({"First", "Second"}, Column(Shown(main), "Pickup"))
+                         ' 1008 signed up in the afternoon of the end date, 8 December.
+                         Choose(Of frmCanvassReportByDate)(main.mnuCanvassByDate, Sub(d)
+                                                                                     d.lstCanvasser.SelectedIndex = 1
+                                                                                     d.dateStartDate.Value = New Date(2026, 11, 1)
+                                                                                     d.dateEndDate.Value = New Date(2026, 12, 8)
+                                                                                 End Sub)
+                         Assert.Equal({"1002", "1008"}, Column(Shown(main), "CustomerNumber"))
                      End Sub)
     End Sub
 
