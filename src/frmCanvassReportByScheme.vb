@@ -32,6 +32,7 @@ Public Class frmCanvassReportByScheme
             Me.ButOK.Enabled = True
         End If
 
+        Me.dateEndDate.MinDate = Me.dateStartDate.Value.ToString
         Me.dateEndDate.Value = SelectedStartDate.AddDays(1)
 
     End Sub

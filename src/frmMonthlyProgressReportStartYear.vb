@@ -30,8 +30,7 @@ Public Class frmMonthlyProgressReportStartYear
         Data = DB.Get_UserSchemes_All(CurrentUserID)
         If Data.Tables.Count > 0 Then
             lstSchemes.DataSource = Data.Tables(0)
-            ' Assumes at least one scheme row; index 0 on an empty table throws.
-            lstSchemes.SelectedIndex = 0
+            If lstSchemes.Items.Count > 0 Then lstSchemes.SelectedIndex = 0
         End If
 
         'populate the years combobox

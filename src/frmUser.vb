@@ -48,6 +48,7 @@ Public Class frmUser
 
             'Close Form
             Me.Close()
+            Exit Sub
 
         End If
 

@@ -81,7 +81,7 @@ Namespace Database
         
         Public Sub New()
             MyBase.New
-            Me.Url = "http://database.calranor.info/ReportsWebService/Database.asmx"
+            Me.Url = "https://database.calranor.info/ReportsWebService/Database.asmx"
             If (Me.IsLocalFileSystemWebService(Me.Url) = true) Then
                 Me.UseDefaultCredentials = true
                 Me.useDefaultCredentialsSetExplicitly = false
