@@ -12,7 +12,7 @@ Public Class frmCanvassReportByDate
 
     End Sub
 
-    Private Sub frmCanvasReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCanvassReportByDate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim oDB As New Local.Database
         Dim ds As DataSet = oDB.Get_Canvassers
 

@@ -18,7 +18,7 @@ Public Class frmCanvassReportByScheme
         Me.DialogResult = DialogResult.OK
     End Sub
 
-    Private Sub frmCanvasReport_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCanvassReportByScheme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim db As New Local.Database
         Dim dsSchemes As DataSet

@@ -417,16 +417,15 @@ Public Class frmMain
 
     Private Sub mnuCanvassByDate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCanvassByDate.Click
 
-        Dim objfrmCRBY As New frmCanvassReportByDate
+        Dim objfrmCRBD As New frmCanvassReportByDate
         Dim SQLDataSet As New DataSet
 
         'Show Canvass Form
-        If (objfrmCRBY.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+        If (objfrmCRBD.ShowDialog() = Windows.Forms.DialogResult.OK) Then
 
             Dim CR As New Canvass_Report_Pickup
-            Dim temp As Date = objfrmCRBY.dateEndDate.Value.Date
-            temp = temp.AddDays(1)
-            SQLDataSet = WebService.Get_CanvassReportByDate(objfrmCRBY.lstCanvasser.SelectedValue, objfrmCRBY.dateStartDate.Value.Date.Year.ToString & "-" & objfrmCRBY.dateStartDate.Value.Date.Day.ToString & "-" & objfrmCRBY.dateStartDate.Value.Date.Month.ToString, temp.Year.ToString & "-" & temp.Day.ToString & "-" & temp.Month.ToString)
+            Dim DayAfterEndDate As Date = objfrmCRBD.dateEndDate.Value.Date.AddDays(1)
+            SQLDataSet = WebService.Get_CanvassReportByDate(objfrmCRBD.lstCanvasser.SelectedValue, objfrmCRBD.dateStartDate.Value.Date.Year.ToString & "-" & objfrmCRBD.dateStartDate.Value.Date.Day.ToString & "-" & objfrmCRBD.dateStartDate.Value.Date.Month.ToString, DayAfterEndDate.Year.ToString & "-" & DayAfterEndDate.Day.ToString & "-" & DayAfterEndDate.Month.ToString)
 
             'Set Data Source
             CR.SetDataSource(SQLDataSet.Tables(0))
@@ -1197,13 +1196,13 @@ Public Class frmMain
     Private Sub mnuProgressReportCompanyTotalsAllPickup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProgressReportCompanyTotalsAllPickup.Click
 
         'Get User Info
-        Dim objfrmSchemes As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
+        Dim objfrmMonthlyProgressReport As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
 
         'Declarations
         Dim SQLDataSet As New DataSet
 
         'Show Form
-        If (objfrmSchemes.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+        If (objfrmMonthlyProgressReport.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim CR As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim MonthNum As Integer = -1
             Dim YearNum As Integer = -1
@@ -1214,7 +1213,7 @@ Public Class frmMain
             CR = New MonthlyProgressReportByMonth()
 
             'Get Report Data
-            Select Case objfrmSchemes.lstMonth.SelectedItem.ToString
+            Select Case objfrmMonthlyProgressReport.lstMonth.SelectedItem.ToString
                 Case "January"
                     MonthNum = 1
                 Case "February"
@@ -1242,7 +1241,7 @@ Public Class frmMain
             End Select
 
 
-            YearNum = CType(objfrmSchemes.lstYear.SelectedValue.ToString, Integer)
+            YearNum = CType(objfrmMonthlyProgressReport.lstYear.SelectedValue.ToString, Integer)
             ' SelectedSchemeIndex is passed into the dialog but never updated from it here, so
             ' this report does not change the remembered scheme.
             SQLDataSet = WebService.Get_MonthlyProgressReport_Data(MonthNum, YearNum, CurrentUserID, PickupStr)
@@ -1258,13 +1257,13 @@ Public Class frmMain
     Private Sub mnuProgressReportCompanyTotalsNormalPickup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProgressReportCompanyTotalsNormalPickup.Click
 
         'Get User Info
-        Dim objfrmSchemes As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
+        Dim objfrmMonthlyProgressReport As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
 
         'Declarations
         Dim SQLDataSet As New DataSet
 
         'Show Form
-        If (objfrmSchemes.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+        If (objfrmMonthlyProgressReport.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim CR As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim MonthNum As Integer = -1
             Dim YearNum As Integer = -1
@@ -1272,7 +1271,7 @@ Public Class frmMain
             CR = New MonthlyProgressReportByMonth()
 
             'Get Report Data
-            Select Case objfrmSchemes.lstMonth.SelectedItem.ToString
+            Select Case objfrmMonthlyProgressReport.lstMonth.SelectedItem.ToString
                 Case "January"
                     MonthNum = 1
                 Case "February"
@@ -1299,7 +1298,7 @@ Public Class frmMain
                     MonthNum = 12
             End Select
 
-            YearNum = CType(objfrmSchemes.lstYear.SelectedValue.ToString, Integer)
+            YearNum = CType(objfrmMonthlyProgressReport.lstYear.SelectedValue.ToString, Integer)
             ' Identical to the All Pickup handler except for PickupStr "Normal".
             SQLDataSet = WebService.Get_MonthlyProgressReport_Data(MonthNum, YearNum, CurrentUserID, PickupStr)
 
@@ -1314,13 +1313,13 @@ Public Class frmMain
     Private Sub mnuProgressReportCompanyTotalsFirstPickup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProgressReportCompanyTotalsFirstPickup.Click
 
         'Get User Info
-        Dim objfrmSchemes As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
+        Dim objfrmMonthlyProgressReport As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
 
         'Declarations
         Dim SQLDataSet As New DataSet
 
         'Show Form
-        If (objfrmSchemes.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+        If (objfrmMonthlyProgressReport.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim CR As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim MonthNum As Integer = -1
             Dim YearNum As Integer = -1
@@ -1328,7 +1327,7 @@ Public Class frmMain
             CR = New MonthlyProgressReportByMonth()
 
             'Get Report Data
-            Select Case objfrmSchemes.lstMonth.SelectedItem.ToString
+            Select Case objfrmMonthlyProgressReport.lstMonth.SelectedItem.ToString
                 Case "January"
                     MonthNum = 1
                 Case "February"
@@ -1355,7 +1354,7 @@ Public Class frmMain
                     MonthNum = 12
             End Select
 
-            YearNum = CType(objfrmSchemes.lstYear.SelectedValue.ToString, Integer)
+            YearNum = CType(objfrmMonthlyProgressReport.lstYear.SelectedValue.ToString, Integer)
             ' Identical to the All Pickup handler except for PickupStr "First".
             SQLDataSet = WebService.Get_MonthlyProgressReport_Data(MonthNum, YearNum, CurrentUserID, PickupStr)
 
@@ -1370,13 +1369,13 @@ Public Class frmMain
     Private Sub mnuProgressReportCompanyTotalsSecondPickup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProgressReportCompanyTotalsSecondPickup.Click
 
         'Get User Info
-        Dim objfrmSchemes As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
+        Dim objfrmMonthlyProgressReport As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
 
         'Declarations
         Dim SQLDataSet As New DataSet
 
         'Show Form
-        If (objfrmSchemes.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+        If (objfrmMonthlyProgressReport.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim CR As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim MonthNum As Integer = -1
             Dim YearNum As Integer = -1
@@ -1384,7 +1383,7 @@ Public Class frmMain
             CR = New MonthlyProgressReportByMonth()
 
             'Get Report Data
-            Select Case objfrmSchemes.lstMonth.SelectedItem.ToString
+            Select Case objfrmMonthlyProgressReport.lstMonth.SelectedItem.ToString
                 Case "January"
                     MonthNum = 1
                 Case "February"
@@ -1411,7 +1410,7 @@ Public Class frmMain
                     MonthNum = 12
             End Select
 
-            YearNum = CType(objfrmSchemes.lstYear.SelectedValue.ToString, Integer)
+            YearNum = CType(objfrmMonthlyProgressReport.lstYear.SelectedValue.ToString, Integer)
             ' Identical to the All Pickup handler except for PickupStr "Second".
             SQLDataSet = WebService.Get_MonthlyProgressReport_Data(MonthNum, YearNum, CurrentUserID, PickupStr)
 
@@ -1427,13 +1426,13 @@ Public Class frmMain
     Private Sub mnuProgressReportCompanyTotalsFirstSecondPickup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuProgressReportCompanyTotalsFirstSecondPickup.Click
 
         'Get User Info
-        Dim objfrmSchemes As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
+        Dim objfrmMonthlyProgressReport As New frmMonthlyProgressReport(CurrentUserID, SelectedSchemeIndex)
 
         'Declarations
         Dim SQLDataSet As New DataSet
 
         'Show Form
-        If (objfrmSchemes.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+        If (objfrmMonthlyProgressReport.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             Dim CR As CrystalDecisions.CrystalReports.Engine.ReportDocument
             Dim MonthNum As Integer = -1
             Dim YearNum As Integer = -1
@@ -1441,7 +1440,7 @@ Public Class frmMain
             CR = New MonthlyProgressReportByMonth()
 
             'Get Report Data
-            Select Case objfrmSchemes.lstMonth.SelectedItem.ToString
+            Select Case objfrmMonthlyProgressReport.lstMonth.SelectedItem.ToString
                 Case "January"
                     MonthNum = 1
                 Case "February"
@@ -1468,7 +1467,7 @@ Public Class frmMain
                     MonthNum = 12
             End Select
 
-            YearNum = CType(objfrmSchemes.lstYear.SelectedValue.ToString, Integer)
+            YearNum = CType(objfrmMonthlyProgressReport.lstYear.SelectedValue.ToString, Integer)
             ' Identical to the All Pickup handler except for PickupStr "First And Second".
             SQLDataSet = WebService.Get_MonthlyProgressReport_Data(MonthNum, YearNum, CurrentUserID, PickupStr)
 

@@ -22,7 +22,7 @@ Public Class frmMonthlyProgressReportStartYear
         DialogResult = Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub frmMonthlyProgressReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMonthlyProgressReportStartYear_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim DB As New Local.Database
         Dim Data As DataSet
 

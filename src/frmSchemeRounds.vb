@@ -28,7 +28,7 @@ Public Class frmSchemeRounds
 
     End Sub
 
-    Private Sub frmAgents_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSchemeRounds_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim db As New Local.Database
         Dim schemes As DataSet
 

@@ -14,7 +14,7 @@ Public Class frmSchemeWeek
     Private Sub ButOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButOK.Click
         Me.DialogResult = DialogResult.OK
     End Sub
-    Private Sub frmScheme_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSchemeWeek_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim db As New Reports.Local.Database
         Dim ds As DataSet = db.Get_UserSchemes(Me.CurrentUserID)
 
@@ -64,15 +64,15 @@ Public Class frmSchemeWeek
 
     Private Sub lstSchemes_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSchemes.SelectedIndexChanged
         Dim db As New Reports.Local.Database
-        Dim lstDrawsRowView As DataRowView
+        Dim lstSchemesRowView As DataRowView
         Dim ds As New DataSet
 
         If Me.lstSchemes.SelectedIndex >= 0 Then
             Me.lstDraws.Enabled = True
-            lstDrawsRowView = CType(Me.lstSchemes.SelectedItem, DataRowView)
+            lstSchemesRowView = CType(Me.lstSchemes.SelectedItem, DataRowView)
             ' The scheme row must hold a non-null ParentID or this cast throws; callers read
             ' SelectedParentID after OK.
-            Me.SelectedParentID = CType(lstDrawsRowView("ParentID"), Long)
+            Me.SelectedParentID = CType(lstSchemesRowView("ParentID"), Long)
             ds = db.Get_Draws(CLng(Me.lstSchemes.SelectedValue))
 
             If ds.Tables.Count > 0 Then

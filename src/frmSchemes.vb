@@ -10,7 +10,7 @@ Public Class frmSchemes
     Private Sub ButOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButOK.Click
         Me.DialogResult = DialogResult.OK
     End Sub
-    Private Sub frmAgents_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSchemes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim db As New Reports.Local.Database
         Dim ds As DataSet = db.Get_UserSchemes(Me.CurrentUserID)
 

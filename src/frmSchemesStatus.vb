@@ -17,7 +17,7 @@ Public Class frmSchemesStatus
     Private Sub ButOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButOK.Click
         Me.DialogResult = DialogResult.OK
     End Sub
-    Private Sub frmAgents_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSchemesStatus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim db As New Reports.Local.Database
         Dim ds As DataSet = db.Get_UserSchemes(Me.CurrentUserID)
 

@@ -17,7 +17,7 @@ Partial Class frmUser
     'Do not modify it using the code editor.
     Friend WithEvents ButCancel As System.Windows.Forms.Button
     Friend WithEvents ButOK As System.Windows.Forms.Button
-    Friend WithEvents labScheme As System.Windows.Forms.Label
+    Friend WithEvents labUsername As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents txtUsername As System.Windows.Forms.TextBox
     Friend WithEvents txtPassword As System.Windows.Forms.TextBox
@@ -28,7 +28,7 @@ Partial Class frmUser
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmUser))
         Me.ButCancel = New System.Windows.Forms.Button
         Me.ButOK = New System.Windows.Forms.Button
-        Me.labScheme = New System.Windows.Forms.Label
+        Me.labUsername = New System.Windows.Forms.Label
         Me.Label1 = New System.Windows.Forms.Label
         Me.txtUsername = New System.Windows.Forms.TextBox
         Me.txtPassword = New System.Windows.Forms.TextBox
@@ -52,13 +52,13 @@ Partial Class frmUser
         Me.ButOK.TabIndex = 3
         Me.ButOK.Text = "OK"
         '
-        'labScheme
+        'labUsername
         '
-        Me.labScheme.Location = New System.Drawing.Point(21, 21)
-        Me.labScheme.Name = "labScheme"
-        Me.labScheme.Size = New System.Drawing.Size(75, 15)
-        Me.labScheme.TabIndex = 4
-        Me.labScheme.Text = "Username"
+        Me.labUsername.Location = New System.Drawing.Point(21, 21)
+        Me.labUsername.Name = "labUsername"
+        Me.labUsername.Size = New System.Drawing.Size(75, 15)
+        Me.labUsername.TabIndex = 4
+        Me.labUsername.Text = "Username"
         '
         'Label1
         '
@@ -114,7 +114,7 @@ Partial Class frmUser
         Me.Controls.Add(Me.txtPassword)
         Me.Controls.Add(Me.txtUsername)
         Me.Controls.Add(Me.Label1)
-        Me.Controls.Add(Me.labScheme)
+        Me.Controls.Add(Me.labUsername)
         Me.Controls.Add(Me.ButCancel)
         Me.Controls.Add(Me.ButOK)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

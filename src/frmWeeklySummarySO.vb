@@ -26,10 +26,10 @@ Public Class frmWeeklySummarySO
 
     End Sub
 
-    Private Sub frmWeeklySummarySchemes_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim oSort As Local.Database = New Local.Database
+    Private Sub frmWeeklySummarySO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim oDB As Local.Database = New Local.Database
 
-        Dim dsSchemes As DataSet = oSort.Get_UserSchemes_All(CurrentUserID)
+        Dim dsSchemes As DataSet = oDB.Get_UserSchemes_All(CurrentUserID)
 
         If dsSchemes.Tables.Count > 0 Then
             lstSchemes.DataSource = dsSchemes.Tables(0)

@@ -13,7 +13,7 @@ Public Class frmWeeklySummarySchemesByWeek
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
     End Sub
 
-    Private Sub frmWeeklySummarySchemes_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWeeklySummarySchemesByWeek_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Database As New Global.Reports.Local.Database
         Dim data As DataSet
 
