@@ -24,20 +24,20 @@ Public Class frmCanvassReportByDate
         End If
 
         ' MinDate is raised before Value is set, because a value below MinDate is rejected.
-        Me.dateEndDate.MinDate = Me.dateStartDate.Value.ToString()
+        Me.dateEndDate.MinDate = Me.dateStartDate.Value
         Me.dateEndDate.Value = SelectedStartDate.AddDays(1)
 
     End Sub
 
     Private Sub dateEndDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateEndDate.ValueChanged
         ' Only the date part is kept. The time of day is dropped.
-        Me.SelectedEndDate = Me.dateEndDate.Value.Date.ToString()
+        Me.SelectedEndDate = Me.dateEndDate.Value.Date
 
     End Sub
 
     Private Sub dateStartDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateStartDate.ValueChanged
-        Me.SelectedStartDate = Me.dateStartDate.Value.Date.ToString()
-        Me.dateEndDate.MinDate = Me.dateStartDate.Value.ToString()
+        Me.SelectedStartDate = Me.dateStartDate.Value.Date
+        Me.dateEndDate.MinDate = Me.dateStartDate.Value
         ' The end date is always reset to the day after the start. A start on day N gives day N+1
         ' and discards any earlier end date.
         Me.dateEndDate.Value = SelectedStartDate.AddDays(1)

@@ -32,20 +32,20 @@ Public Class frmCanvassReportByScheme
             Me.ButOK.Enabled = True
         End If
 
-        Me.dateEndDate.MinDate = Me.dateStartDate.Value.ToString
+        Me.dateEndDate.MinDate = Me.dateStartDate.Value
         Me.dateEndDate.Value = SelectedStartDate.AddDays(1)
 
     End Sub
 
     Private Sub dateEndDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateEndDate.ValueChanged
-        SelectedEndDate = Me.dateEndDate.Value.Date.ToString
+        SelectedEndDate = Me.dateEndDate.Value.Date
     End Sub
 
     Private Sub dateStartDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateStartDate.ValueChanged
-        SelectedStartDate = Me.dateStartDate.Value.Date.ToString
+        SelectedStartDate = Me.dateStartDate.Value.Date
         ' MinDate is set before Value because a Value below MinDate throws. Start plus one day
         ' always clears MinDate, so the end date stays after the start.
-        Me.dateEndDate.MinDate = Me.dateStartDate.Value.ToString
+        Me.dateEndDate.MinDate = Me.dateStartDate.Value
         Me.dateEndDate.Value = SelectedStartDate.AddDays(1)
     End Sub
 End Class

@@ -268,7 +268,7 @@ Public Class frmMain
         Dim cell As Integer = 0
 
         For Each column As DataColumn In dtData.Tables(0).Columns
-            objSheet.Cells(row, cell).Value = column.ColumnName.ToString
+            objSheet.Cells(row, cell).Value = column.ColumnName
             cell = cell + 1
         Next
 
@@ -289,12 +289,12 @@ Public Class frmMain
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' The path is joined with a literal backslash after SelectedPath, and a file of the
             ' same name there is written over.
-            objBook.SaveXlsx(FolderBrowserDialog1.SelectedPath.ToString & "\" & FileName & ".xlsx")
+            objBook.SaveXlsx(FolderBrowserDialog1.SelectedPath & "\" & FileName & ".xlsx")
         Else
             Return False
         End If
         ' The result reports whether the file could be opened, not only whether it was saved.
-        Return TryToDisplayGeneratedFile(FolderBrowserDialog1.SelectedPath.ToString & "\" & FileName & ".xlsx")
+        Return TryToDisplayGeneratedFile(FolderBrowserDialog1.SelectedPath & "\" & FileName & ".xlsx")
     End Function
 
     Private Function GetSystemDirectory(ByVal Folder As Environment.SpecialFolder) As String
@@ -520,9 +520,9 @@ Public Class frmMain
                 SQLDataSet = WebService.Get_CustomersReport_Data(CType(objfrmSchemeRounds.lstSchemes.SelectedValue, Long), CType(objfrmSchemeRounds.lstRounds.SelectedValue, Long), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 0 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 1 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False))
 
                 'Return Values
-                SelectedSchemeIndex = CType(objfrmSchemeRounds.lstSchemes.SelectedIndex, Integer)
-                SelectedRoundIndex = CType(objfrmSchemeRounds.lstRounds.SelectedIndex, Integer)
-                SelectedWhatToPrintIndex = CType(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex, Integer)
+                SelectedSchemeIndex = objfrmSchemeRounds.lstSchemes.SelectedIndex
+                SelectedRoundIndex = objfrmSchemeRounds.lstRounds.SelectedIndex
+                SelectedWhatToPrintIndex = objfrmSchemeRounds.lstWhatToPrint.SelectedIndex
 
                 'Set Data Source
                 CR.SetDataSource(SQLDataSet.Tables(0))
@@ -546,7 +546,7 @@ Public Class frmMain
             SQLDataSet = WebService.Get_Adverts_Data(CType(objfrmSchemes.lstSchemes.SelectedValue, Long))
 
             'Return Values
-            SelectedSchemeIndex = CType(objfrmSchemes.lstSchemes.SelectedIndex, Integer)
+            SelectedSchemeIndex = objfrmSchemes.lstSchemes.SelectedIndex
 
             'Create Data Source
             If (CreateAdvertsDataSource(SQLDataSet)) Then
@@ -572,9 +572,9 @@ Public Class frmMain
             SQLDataSet = WebService.Get_LabelsReport_Data(CType(objfrmSchemeRounds.lstSchemes.SelectedValue, Long), CType(objfrmSchemeRounds.lstRounds.SelectedValue, Long), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 0 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 1 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False))
 
             'Return Values
-            SelectedSchemeIndex = CType(objfrmSchemeRounds.lstSchemes.SelectedIndex, Integer)
-            SelectedRoundIndex = CType(objfrmSchemeRounds.lstRounds.SelectedIndex, Integer)
-            SelectedWhatToPrintIndex = CType(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex, Integer)
+            SelectedSchemeIndex = objfrmSchemeRounds.lstSchemes.SelectedIndex
+            SelectedRoundIndex = objfrmSchemeRounds.lstRounds.SelectedIndex
+            SelectedWhatToPrintIndex = objfrmSchemeRounds.lstWhatToPrint.SelectedIndex
 
             'Create Data Source
             If (CreateLabelsDataSource(SQLDataSet)) Then
@@ -602,7 +602,7 @@ Public Class frmMain
             SQLDataSet = WebService.Get_News_Data(CType(objfrmSchemes.lstSchemes.SelectedValue, Long))
 
             'Return Values
-            SelectedSchemeIndex = CType(objfrmSchemes.lstSchemes.SelectedIndex, Integer)
+            SelectedSchemeIndex = objfrmSchemes.lstSchemes.SelectedIndex
 
             'Create Data Source
             If (CreateNewsDataSource(SQLDataSet)) Then
@@ -635,9 +635,9 @@ Public Class frmMain
             SQLDataSet = WebService.Get_LabelsReport_Data(CType(objfrmSchemeRounds.lstSchemes.SelectedValue, Long), CType(objfrmSchemeRounds.lstRounds.SelectedValue, Long), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 0 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 1 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False))
 
             'Return Values
-            SelectedSchemeIndex = CType(objfrmSchemeRounds.lstSchemes.SelectedIndex, Integer)
-            SelectedRoundIndex = CType(objfrmSchemeRounds.lstRounds.SelectedIndex, Integer)
-            SelectedWhatToPrintIndex = CType(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex, Integer)
+            SelectedSchemeIndex = objfrmSchemeRounds.lstSchemes.SelectedIndex
+            SelectedRoundIndex = objfrmSchemeRounds.lstRounds.SelectedIndex
+            SelectedWhatToPrintIndex = objfrmSchemeRounds.lstWhatToPrint.SelectedIndex
 
 
             'Set Data Source 
@@ -779,9 +779,9 @@ Public Class frmMain
             SQLDataSet = WebService.Get_LabelsReport_Data(CType(objfrmSchemeRounds.lstSchemes.SelectedValue, Long), CType(objfrmSchemeRounds.lstRounds.SelectedValue, Long), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 0 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 1 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False))
 
             'Return Values
-            SelectedSchemeIndex = CType(objfrmSchemeRounds.lstSchemes.SelectedIndex, Integer)
-            SelectedRoundIndex = CType(objfrmSchemeRounds.lstRounds.SelectedIndex, Integer)
-            SelectedWhatToPrintIndex = CType(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex, Integer)
+            SelectedSchemeIndex = objfrmSchemeRounds.lstSchemes.SelectedIndex
+            SelectedRoundIndex = objfrmSchemeRounds.lstRounds.SelectedIndex
+            SelectedWhatToPrintIndex = objfrmSchemeRounds.lstWhatToPrint.SelectedIndex
 
 
             'Set Data Source 
@@ -812,9 +812,9 @@ Public Class frmMain
             SQLDataSet = WebService.Get_LabelsReport_Data(CType(objfrmSchemeRounds.lstSchemes.SelectedValue, Long), CType(objfrmSchemeRounds.lstRounds.SelectedValue, Long), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 0 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False), IIf(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 1 Or objfrmSchemeRounds.lstWhatToPrint.SelectedIndex = 2, True, False))
 
             'Return Values
-            SelectedSchemeIndex = CType(objfrmSchemeRounds.lstSchemes.SelectedIndex, Integer)
-            SelectedRoundIndex = CType(objfrmSchemeRounds.lstRounds.SelectedIndex, Integer)
-            SelectedWhatToPrintIndex = CType(objfrmSchemeRounds.lstWhatToPrint.SelectedIndex, Integer)
+            SelectedSchemeIndex = objfrmSchemeRounds.lstSchemes.SelectedIndex
+            SelectedRoundIndex = objfrmSchemeRounds.lstRounds.SelectedIndex
+            SelectedWhatToPrintIndex = objfrmSchemeRounds.lstWhatToPrint.SelectedIndex
 
 
             'Set Data Source 

@@ -19,17 +19,17 @@ Public Class frmWelcomeLetterByDate
 
     Private Sub dateEndDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateEndDate.ValueChanged
 
-        SelectedEndDate = CType(dateEndDate.Value.Date.ToString, Date)
+        SelectedEndDate = dateEndDate.Value.Date
 
     End Sub
 
     Private Sub dateStartDate_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dateStartDate.ValueChanged
 
         ' The time part is dropped so only the calendar day is kept.
-        SelectedStartDate = CType(dateStartDate.Value.Date.ToString, Date)
+        SelectedStartDate = dateStartDate.Value.Date
 
         ' Keeps the end date from going before the start date.
-        dateEndDate.MinDate = CType(dateStartDate.Value.ToString, Date)
+        dateEndDate.MinDate = dateStartDate.Value
 
         ' Every change of start resets the end to the next day, discarding any earlier end choice.
         dateEndDate.Value = SelectedStartDate.AddDays(1)
