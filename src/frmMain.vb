@@ -23,7 +23,7 @@ Public Class frmMain
     ''' </summary>
     Private SelectedSchemeIndex As Long = -1
     Private SelectedRoundIndex As Long = -1
-    Private SelectedDrawIndex As Long = -1 '(7.07)
+    Private SelectedDrawIndex As Long = -1
     Private SelectedWhatToPrintIndex As Long = -1
 
     'Data Sources
